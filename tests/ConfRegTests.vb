@@ -11,6 +11,7 @@ Public Class ConfRegTests
         End Using
 
         Dim archivo = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), ".mono/registry/CurrentUser/control panel/international/values.xml")
+        ' CodeBase, not Location: the runner loads a shadow copy that lacks the program's dependencies.
         Dim p = Process.Start(New ProcessStartInfo("mono", """" & New Uri(GetType(ConfReg).Assembly.CodeBase).LocalPath & """") With {.UseShellExecute = False})
         Dim valores As Dictionary(Of String, String) = Nothing
         Try
