@@ -62,7 +62,7 @@ Public Class ConfReg
 
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub ConfReg_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' The first write comes one Interval (10000 ms, ten seconds) after load, not at load. This
         ' Forms timer ticks on the UI thread, so ticks never overlap, and an exception from
